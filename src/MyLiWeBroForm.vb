@@ -100,7 +100,7 @@ Public Class MyLiWeBroForm
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         'Exit the Application
-        Application.Exit()
+        Me.Close()
     End Sub
 
 #End Region
