@@ -105,9 +105,10 @@ Public Class BrowserTests
 
     <Test>
     Public Sub CloseSavesSizeAndPlaceForTheNextStart()
-        Global.MyLittleWebBrowser.My.MySettings.Default.MainFormSize = New Size(640, 480)
-        Global.MyLittleWebBrowser.My.MySettings.Default.MainFormLocation = New Point(20, 30)
-        Global.MyLittleWebBrowser.My.MySettings.Default.Save()
+        Dim settings As Global.MyLittleWebBrowser.My.MySettings = Global.MyLittleWebBrowser.My.MySettings.Default
+        settings.MainFormSize = New Size(640, 480)
+        settings.MainFormLocation = New Point(20, 30)
+        settings.Save()
         Using form As MyLiWeBroForm = StartForm()
             Assert.AreEqual(New Size(640, 480), form.Size)
             Assert.AreEqual(New Point(20, 30), form.Location)
@@ -116,7 +117,7 @@ Public Class BrowserTests
             form.Location = New Point(40, 50)
             form.ExitToolStripMenuItem.PerformClick()
         End Using
-        Global.MyLittleWebBrowser.My.MySettings.Default.Reload()
+        settings.Reload()
         Using form As MyLiWeBroForm = StartForm()
             Assert.AreEqual(New Size(700, 500), form.Size)
             Assert.AreEqual(New Point(40, 50), form.Location)

@@ -133,7 +133,7 @@ namespace Mono.WebKit
             }
         }
 
-        public void Shutdown() { if (client != null) client.CancelAsync(); }
+        public void Shutdown() { Stop(); }
         public void FocusIn(FocusOption focus) { }
         public void FocusOut() { }
         public void Activate() { }
