@@ -45,8 +45,10 @@ Public Class MyLiWeBroForm
 
         'stuff to do when form is closed
         'save app settings
-        My.Settings.MainFormSize = Me.Size
-        My.Settings.MainFormLocation = Me.Location
+        ' A minimized window's own bounds lie off screen, so its restore bounds are saved instead.
+        Dim bounds As System.Drawing.Rectangle = If(Me.WindowState = System.Windows.Forms.FormWindowState.Minimized, Me.RestoreBounds, Me.Bounds)
+        My.Settings.MainFormSize = bounds.Size
+        My.Settings.MainFormLocation = bounds.Location
         ' Without Save the assignments above last only for this run.
         My.Settings.Save()
     End Sub
@@ -226,14 +228,15 @@ Public Class MyLiWeBroForm
 
     ''' <summary>
     ''' Scales the browser's progress onto the bar's range. For example, 50 of 200 with a bar
-    ''' Maximum of 100 gives 25. A MaximumProgress of 0 skips the update.
+    ''' Maximum of 100 gives 25. A MaximumProgress of 0 skips the update; a CurrentProgress of -1
+    ''' (download finished) or above MaximumProgress fills the bar.
     ''' </summary>
     Private Sub MyWebBrowser_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles MyWebBrowser.ProgressChanged
         'use a bar to give feedback about the progress of the current navigation command
 
         If e.MaximumProgress <> CLng(0) Then
             'try to avoid a div by 0 error
-            Me.ToolStripProgressBar1.Value = e.CurrentProgress / e.MaximumProgress * ToolStripProgressBar1.Maximum
+            Me.ToolStripProgressBar1.Value = Math.Min(If(e.CurrentProgress < 0, e.MaximumProgress, e.CurrentProgress), e.MaximumProgress) / e.MaximumProgress * ToolStripProgressBar1.Maximum
         End If
 
     End Sub

@@ -133,6 +133,12 @@ Public Class BrowserTests
             Assert.AreEqual(form.ToolStripProgressBar1.Maximum, form.ToolStripProgressBar1.Value)
             Assert.AreEqual("&Refresh", form.BtnGoStopRefresh.Text)
             Assert.AreEqual("Page A - MyLiWeBro", form.Text)
+            ' -1 tells that the download has finished; progress may also run past its maximum.
+            For Each current As Long In New Long() {-1, 150}
+                form.ToolStripProgressBar1.Value = 0
+                GetType(WebBrowser).GetMethod("OnProgressChanged", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.MyWebBrowser, New Object() {New WebBrowserProgressChangedEventArgs(current, 100)})
+                Assert.AreEqual(form.ToolStripProgressBar1.Maximum, form.ToolStripProgressBar1.Value)
+            Next
         End Using
     End Sub
 
