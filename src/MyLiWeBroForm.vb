@@ -234,7 +234,7 @@ Public Class MyLiWeBroForm
     Private Sub MyWebBrowser_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles MyWebBrowser.ProgressChanged
         'use a bar to give feedback about the progress of the current navigation command
 
-        If e.MaximumProgress <> CLng(0) Then
+        If e.MaximumProgress <> 0 Then
             'try to avoid a div by 0 error
             Me.ToolStripProgressBar1.Value = Math.Min(If(e.CurrentProgress < 0, e.MaximumProgress, e.CurrentProgress), e.MaximumProgress) / e.MaximumProgress * ToolStripProgressBar1.Maximum
         End If
