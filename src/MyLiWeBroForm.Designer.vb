@@ -33,7 +33,7 @@ Partial Class MyLiWeBroForm
         Me.BtnGoBack = New System.Windows.Forms.Button
         Me.BtnGoStopRefresh = New System.Windows.Forms.Button
         Me.AddressTextBox = New System.Windows.Forms.TextBox
-        Me.MainMenuStrip = New System.Windows.Forms.MenuStrip
+        Me.MenuStripMain = New System.Windows.Forms.MenuStrip
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -67,7 +67,7 @@ Partial Class MyLiWeBroForm
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
         Me.NavigationPanel.SuspendLayout()
         Me.PrintGroupBox.SuspendLayout()
-        Me.MainMenuStrip.SuspendLayout()
+        Me.MenuStripMain.SuspendLayout()
         Me.MainStatusStrip.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -198,14 +198,14 @@ Partial Class MyLiWeBroForm
         Me.AddressTextBox.Size = New System.Drawing.Size(399, 20)
         Me.AddressTextBox.TabIndex = 0
         '
-        'MainMenuStrip
+        'MenuStripMain
         '
-        Me.MainMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.NavigateToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.BookmarksToolStripMenuItem1, Me.HelpToolStripMenuItem})
-        Me.MainMenuStrip.Location = New System.Drawing.Point(0, 0)
-        Me.MainMenuStrip.Name = "MainMenuStrip"
-        Me.MainMenuStrip.Size = New System.Drawing.Size(792, 24)
-        Me.MainMenuStrip.TabIndex = 2
-        Me.MainMenuStrip.Text = "Main Menu"
+        Me.MenuStripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.NavigateToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.BookmarksToolStripMenuItem1, Me.HelpToolStripMenuItem})
+        Me.MenuStripMain.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStripMain.Name = "MenuStripMain"
+        Me.MenuStripMain.Size = New System.Drawing.Size(792, 24)
+        Me.MenuStripMain.TabIndex = 2
+        Me.MenuStripMain.Text = "Main Menu"
         '
         'FileToolStripMenuItem
         '
@@ -411,7 +411,7 @@ Partial Class MyLiWeBroForm
         Me.Controls.Add(Me.MainStatusStrip)
         Me.Controls.Add(Me.MyWebBrowser)
         Me.Controls.Add(Me.NavigationPanel)
-        Me.Controls.Add(Me.MainMenuStrip)
+        Me.Controls.Add(Me.MenuStripMain)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "MyLiWeBroForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
@@ -419,8 +419,8 @@ Partial Class MyLiWeBroForm
         Me.NavigationPanel.ResumeLayout(False)
         Me.NavigationPanel.PerformLayout()
         Me.PrintGroupBox.ResumeLayout(False)
-        Me.MainMenuStrip.ResumeLayout(False)
-        Me.MainMenuStrip.PerformLayout()
+        Me.MenuStripMain.ResumeLayout(False)
+        Me.MenuStripMain.PerformLayout()
         Me.MainStatusStrip.ResumeLayout(False)
         Me.MainStatusStrip.PerformLayout()
         Me.ResumeLayout(False)
@@ -453,7 +453,6 @@ Partial Class MyLiWeBroForm
     Friend WithEvents GoSearchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddBookmarkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MyWebBrowser As System.Windows.Forms.WebBrowser
-    Friend WithEvents MainMenuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents MainStatusStrip As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents StatusTextDisplayLabel As System.Windows.Forms.ToolStripStatusLabel
